@@ -228,7 +228,7 @@ Public Class VirtualDirectoryManager
 
         Dim sIISPath As String
 
-        sIISPath = GetIISPath(sHost, sServer, sVirDirName)
+        sIISPath = GetIISPath(sHost, sServer, "")
         Delete(sIISPath, sVirDirName)
 
     End Sub
