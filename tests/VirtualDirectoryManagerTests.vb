@@ -6,11 +6,12 @@ Public Class VirtualDirectoryManagerTests : Implements IDisposable
 
     Private ReadOnly configFile As String = IO.Path.Combine("System32", "inetsrv", "config", "applicationHost.config")
     Private ReadOnly windir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Private ReadOnly copiedConfig As String = IO.Path.Combine(windir, configFile)
     Private ReadOnly manager As New VirtualDirectoryManager
 
     Public Sub New()
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.Combine(windir, configFile)))
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs", "windir", configFile), IO.Path.Combine(windir, configFile))
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(copiedConfig))
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs", "windir", configFile), copiedConfig)
         Environment.SetEnvironmentVariable("windir", windir)
     End Sub
 
@@ -20,7 +21,7 @@ Public Class VirtualDirectoryManagerTests : Implements IDisposable
 
     Private Function PhysicalPaths(ByVal virtualPath As String) As String()
         Dim doc As New Xml.XmlDocument
-        doc.Load(IO.Path.Combine(windir, configFile))
+        doc.Load(copiedConfig)
         Return doc.SelectNodes("//site[@id='1']/application[@path='/']/virtualDirectory[@path='" & virtualPath & "']").Cast(Of Xml.XmlElement).Select(Function(e) e.GetAttribute("physicalPath")).ToArray
     End Function
 
@@ -60,9 +61,9 @@ Public Class VirtualDirectoryManagerTests : Implements IDisposable
 
     <Fact>
     Public Sub CreateWithAFailedLogonTouchesNothing()
-        Dim before As String = IO.File.ReadAllText(IO.Path.Combine(windir, configFile))
+        Dim before As String = IO.File.ReadAllText(copiedConfig)
         Assert.False(manager.CreateVirtualDir("/srv/orders", "Orders", True, Nothing, VirtualDirectoryManager.Trinary.True, VirtualDirectoryManager.Trinary.Unspecified, VirtualDirectoryManager.Trinary.Unspecified, "user", "domain", "password"))
-        Assert.Equal(before, IO.File.ReadAllText(IO.Path.Combine(windir, configFile)))
+        Assert.Equal(before, IO.File.ReadAllText(copiedConfig))
     End Sub
 
     <Fact>
