@@ -37,7 +37,7 @@ Public Class SessionState : Inherits Collections.Specialized.NameObjectCollectio
             If UseHttpContext() Then
                 Return (HttpContext.Current.Session(index))
             Else
-                Return _collection(index)
+                Return New ArrayList(_collection.Values).Item(index)
             End If
         End Get
     End Property
@@ -66,14 +66,18 @@ Public Class SessionState : Inherits Collections.Specialized.NameObjectCollectio
         If UseHttpContext() Then
             HttpContext.Current.Session.Add(name, value)
         Else
-            _collection.Add(name, value)
+            SyncLock _collection.GetType()
+                _collection.Add(name, value)
+            End SyncLock
         End If
     End Sub
     Public Shared Sub Remove(ByVal name As String)
         If UseHttpContext() Then
             HttpContext.Current.Session.Remove(name)
         Else
-            _collection.Remove(name)
+            SyncLock _collection.GetType()
+                _collection.Remove(name)
+            End SyncLock
         End If
     End Sub
 

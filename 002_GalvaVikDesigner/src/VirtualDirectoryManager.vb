@@ -67,7 +67,7 @@ Public Class VirtualDirectoryManager
     Public Shared Function GetPhysicalPath(ByVal sHost As String, ByVal sServer As String, ByVal sVirDirName As String, ByRef sPhysicalPath As String) As Boolean
 
         Dim sIISPath As String
-        Dim idd As DirectoryEntry
+        Dim idd As DirectoryEntry = Nothing
         Try
             sIISPath = GetIISPath(sHost, sServer, sVirDirName)
             If VirDirExists(sIISPath) Then
@@ -80,6 +80,8 @@ Public Class VirtualDirectoryManager
                 End If
             End If
         Catch Ex As Exception
+        Finally
+            If Not IsNothing(idd) Then idd.Close()
         End Try
         Return False
 
@@ -106,8 +108,8 @@ Public Class VirtualDirectoryManager
     Public Function Create(ByVal sHost As String, ByVal sServer As String, ByVal sPhysicalPath As String, ByVal sVirDirName As String, ByVal bIsApp As Boolean, ByVal realm As String, ByVal isAuthenticationAnonymous As Trinary, ByVal isAuthenticationBasic As Trinary, ByVal isIntegratedWindowsAuthentication As Trinary) As Boolean
 
         Dim sIISPath As String
-        Dim iddroot As DirectoryEntry
-        Dim iddto As DirectoryEntry
+        Dim iddroot As DirectoryEntry = Nothing
+        Dim iddto As DirectoryEntry = Nothing
         Dim dirEntries As DirectoryEntries
         Try
 
@@ -166,6 +168,8 @@ Public Class VirtualDirectoryManager
                 Return True
             End If
         Catch ex As Exception
+            If Not IsNothing(iddto) Then iddto.Close()
+            If Not IsNothing(iddroot) Then iddroot.Close()
         End Try
         ' Any exception, or a missing site root, ends in False.
         Return False
@@ -185,7 +189,7 @@ Public Class VirtualDirectoryManager
     ''' </summary>
     Public Function Update(ByVal sIISPath As String, ByVal sPhysicalPath As String, ByVal bIsApp As Boolean, ByVal realm As String, ByVal isAuthenticationAnonymous As Trinary, ByVal isAuthenticationBasic As Trinary, ByVal isIntegratedWindowsAuthentication As Trinary) As Boolean
 
-        Dim iddvdir As DirectoryEntry
+        Dim iddvdir As DirectoryEntry = Nothing
         Try
             If VirDirExists(sIISPath) Then
                 iddvdir = New DirectoryEntry(sIISPath)
@@ -220,6 +224,7 @@ Public Class VirtualDirectoryManager
                 Return True
             End If
         Catch ex As Exception
+            If Not IsNothing(iddvdir) Then iddvdir.Close()
         End Try
         Return False
     End Function
@@ -240,7 +245,7 @@ Public Class VirtualDirectoryManager
     ''' </summary>
     Private Function Delete(ByVal sIISPath As String, ByVal sVirDirName As String) As Boolean
 
-        Dim idd As DirectoryEntry
+        Dim idd As DirectoryEntry = Nothing
         Dim params() As Object
         Try
             params = New Object() {"IISWebVirtualDir", sVirDirName.ToString}
@@ -252,6 +257,8 @@ Public Class VirtualDirectoryManager
         Catch ex As Exception
             returnMessage = returnMessage & "Delete of Virtual Directory Failed: " & ex.Message & vbCrLf
             Return False
+        Finally
+            If Not IsNothing(idd) Then idd.Close()
         End Try
         Return True
 
