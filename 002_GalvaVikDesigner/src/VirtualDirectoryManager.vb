@@ -119,7 +119,7 @@ Public Class VirtualDirectoryManager
                 dirEntries = iddroot.Children
                 ' The new child takes the root's schema class. It is committed at once so it
                 ' exists on the server before its properties are written.
-                iddto = dirEntries.Add(sVirDirName, iddroot.SchemaClassName.ToString)
+                iddto = dirEntries.Add(sVirDirName, iddroot.SchemaClassName)
                 iddto.CommitChanges()
 
                 'path
@@ -284,10 +284,10 @@ Public Class VirtualDirectoryManager
             If bImpersonate AndAlso Not impersonation.impersonateValidUser(username, domainname, password) Then
             Else
                 ' This always targets site "1" on localhost.
-                Dim newStr As String = GetIISPath("localhost", "1", "")
+                Dim sIISPath As String = GetIISPath("localhost", "1", "")
                 ' Any directory with the same name under the site root is removed first, so the
                 ' Add in Create does not meet an existing child.
-                Delete(newStr, vdirname)
+                Delete(sIISPath, vdirname)
                 ok = Create("localhost", "1", dir, vdirname, bIsApp, realm, isAuthenticationAnonymous, isAuthenticationBasic, isIntegratedWindowsAuthentication)
 
                 ' Impersonation ends before the fallback, so IIS7ApplicationManager runs under the
